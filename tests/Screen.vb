@@ -1,5 +1,7 @@
 Imports System.Reflection
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>Opens frm_WiWii as the program does and raises control events as the user's mouse would.</summary>
 Public MustInherit Class Screen
     Implements IDisposable
@@ -36,7 +38,37 @@ Public MustInherit Class Screen
         Raise(target, "OnMouseClick", New MouseEventArgs(button, 1, x, y, 0))
     End Sub
 
+    ''' <summary>
+    ''' Right-clicks the tile while a timer plays the user: it hands the open settings dialog to
+    ''' fill, presses OK or Abbrechen, then closes a message box that follows and returns its text.
+    ''' </summary>
+    Protected Function SetUp(tile As PictureBox, fill As Action(Of frm_SetWiWii), ok As Boolean) As String
+        Dim message As String = Nothing
+        Dim answered = False
+        Dim user As New Timer With {.Interval = 50}
+        AddHandler user.Tick,
+            Sub()
+                For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    Dim dialog = TryCast(open, frm_SetWiWii)
+                    If dialog IsNot Nothing AndAlso dialog.Visible AndAlso Not answered Then
+                        answered = True
+                        fill(dialog)
+                        If ok Then dialog.OK_Button.PerformClick() Else dialog.Cancel_Button.PerformClick()
+                    ElseIf open.GetType().Name = "MessageBoxForm" AndAlso open.Visible Then
+                        message = open.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(open)
+                        open.Close()
+                    End If
+                Next
+            End Sub
+        user.Start()
+        Click(tile, MouseButtons.Right)
+        user.Dispose()
+        Assert.True(answered, "the settings dialog did not open")
+        Return message
+    End Function
+
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        Global.WiWii.My.MyProject.Forms.frm_SetWiWii = Nothing
         Form.Dispose()
         DeleteSavedTiles()
     End Sub
