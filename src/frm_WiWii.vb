@@ -20,7 +20,7 @@ Public Class frm_WiWii
         FileClose(1)
         For i As Integer = 0 To WiWii_image.Length - 1
             On Error Resume Next
-            WiWii_image(i).save(My.Application.Info.DirectoryPath & "\chanells.Wii." & i.ToString)
+            WiWii_image(i).save(IO.Path.Combine(My.Application.Info.DirectoryPath, "chanells.Wii." & i.ToString))
         Next
     End Sub
 
@@ -105,7 +105,7 @@ Public Class frm_WiWii
         Dim modu = Drawing.Icon.ExtractAssociatedIcon((My.Application.GetEnvironmentVariable("windir") & "\explorer.exe")).ToBitmap
         WiWii_image = Array.CreateInstance((modu.GetType), CInt(cols * rows))
         For i As Integer = 0 To WiWii_image.Length - 1
-            WiWii_image(i) = Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\chanells.Wii." & i.ToString)
+            WiWii_image(i) = Drawing.Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "chanells.Wii." & i.ToString))
         Next
         For rowsi As Integer = 1 To cols
             For colsi As Integer = 1 To rows
@@ -128,10 +128,11 @@ Public Class frm_WiWii
                 AddHandler insert1.MouseHover, AddressOf WiWii_hover
                 AddHandler insert1.MouseLeave, AddressOf WiWii_leave
 
-                ' If the lookup below fails, Tag stays "" rather than Nothing, so the left-click
-                ' StartsWith check still has a string.
+                ' If the lookup below fails, or reads back a blank slot of chanells.Wii as Nothing,
+                ' Tag stays "" rather than Nothing, so the left-click StartsWith check still has a
+                ' string.
                 insert1.Tag = ""
-                insert1.Tag = WiWii_inhalt(WiWiis)
+                insert1.Tag = If(WiWii_inhalt(WiWiis), "")
                 insert1.Image = WiWii_image(WiWiis)
                 WiWiis = WiWiis + 1
 

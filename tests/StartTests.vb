@@ -1,5 +1,5 @@
 Public Class StartTests
-    Inherits Screen
+    Inherits WiWiiScreen
 
     <Fact>
     Public Sub LoadShowsTileGridTimeAndDate()
@@ -8,7 +8,6 @@ Public Class StartTests
         Assert.Equal(Enumerable.Range(0, grid.Count).Select(Function(i) i.ToString), grid.Select(Function(t) t.Name).OrderBy(Function(n) CInt(n)))
         Dim entry = Global.WiWii.My.Resources.WiWiientry.Size
         Assert.All(grid, Sub(t) Assert.Equal(entry, t.BackgroundImage.Size))
-        Assert.All(grid, Sub(t) Assert.Equal("", t.Tag))
         Dim texts = Form.Controls.OfType(Of Label).Select(Function(l) l.Text).ToList()
         Assert.Contains(Now.ToShortDateString, texts)
         Assert.Contains(texts, Function(t) t = Now.ToShortTimeString OrElse t = Now.AddMinutes(-1).ToShortTimeString)

@@ -1,14 +1,12 @@
 Public Class TileTests
-    Inherits Screen
+    Inherits WiWiiScreen
 
-    ReadOnly Folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "wiwii-" & Guid.NewGuid().ToString("N"))).FullName
-    ReadOnly Program As String = IO.Path.Combine(Folder, "start.sh")
+    ReadOnly Program As String = IO.Path.Combine(Folder, "s")
 
     Public Sub New()
         IO.File.WriteAllText(Program, "#!/bin/sh" & vbLf & "touch """ & Folder & "/started""" & vbLf)
         Shell("chmod +x """ & Program & """", AppWinStyle.Hide, True)
     End Sub
-
 
     <Fact>
     Public Sub SettingUpATileShowsIconOrOwnPictureAndReopensWithItsSetting()
@@ -17,10 +15,7 @@ Public Class TileTests
         Assert.Equal("[exec]" & Program, tile.Tag)
         Assert.NotNull(tile.Image)
 
-        Dim picture = IO.Path.Combine(Folder, "own.png")
-        Using own As New Bitmap(7, 5)
-            own.Save(picture, Imaging.ImageFormat.Png)
-        End Using
+        Dim picture = OwnPicture()
         SetUp(tile, Sub(d)
                         Assert.Equal(0, d.cbo_actions.SelectedIndex)
                         Assert.Equal(Program, d.txt_action.Text)
@@ -28,11 +23,6 @@ Public Class TileTests
                         d.txt_pic.Text = picture
                     End Sub, True)
         Assert.Equal(New Size(7, 5), tile.Image.Size)
-    End Sub
-
-    Private Sub Choose(dialog As frm_SetWiWii, path As String)
-        dialog.cbo_actions.SelectedIndex = 0
-        dialog.txt_action.Text = path
     End Sub
 
     <Fact>
@@ -78,10 +68,5 @@ Public Class TileTests
         Assert.Equal(Cursors.Help, Form.Cursor)
         Raise(Tiles()(0), "OnMouseLeave", EventArgs.Empty)
         Assert.Equal(Cursors.Default, Form.Cursor)
-    End Sub
-
-    Public Overrides Sub Dispose()
-        MyBase.Dispose()
-        IO.Directory.Delete(Folder, True)
     End Sub
 End Class

@@ -3,10 +3,12 @@ Imports System.Reflection
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>Opens frm_WiWii as the program does and raises control events as the user's mouse would.</summary>
-Public MustInherit Class Screen
+Public MustInherit Class WiWiiScreen
     Implements IDisposable
 
     Protected ReadOnly Form As frm_WiWii
+    ' chanells.Wii keeps all tile settings in one record of the default 128 bytes: short paths.
+    Protected ReadOnly Folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N").Remove(6))).FullName
 
     Protected Sub New()
         DeleteSavedTiles()
@@ -34,8 +36,8 @@ Public MustInherit Class Screen
         target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {args})
     End Sub
 
-    Protected Shared Sub Click(target As Control, button As MouseButtons, Optional x As Integer = 1, Optional y As Integer = 1)
-        Raise(target, "OnMouseClick", New MouseEventArgs(button, 1, x, y, 0))
+    Protected Shared Sub Click(target As Control, button As MouseButtons)
+        Raise(target, "OnMouseClick", New MouseEventArgs(button, 1, 1, 1, 0))
     End Sub
 
     ''' <summary>
@@ -67,9 +69,25 @@ Public MustInherit Class Screen
         Return message
     End Function
 
-    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+    ''' <summary>Chooses "Ausführen" with the given command line in the settings dialog.</summary>
+    Protected Shared Sub Choose(dialog As frm_SetWiWii, path As String)
+        dialog.cbo_actions.SelectedIndex = 0
+        dialog.txt_action.Text = path
+    End Sub
+
+    ''' <summary>Writes a 7 by 5 picture into Folder and returns its path.</summary>
+    Protected Function OwnPicture() As String
+        Dim path = IO.Path.Combine(Folder, "p.png")
+        Using own As New Bitmap(7, 5)
+            own.Save(path, Imaging.ImageFormat.Png)
+        End Using
+        Return path
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
         Global.WiWii.My.MyProject.Forms.frm_SetWiWii = Nothing
         Form.Dispose()
         DeleteSavedTiles()
+        IO.Directory.Delete(Folder, True)
     End Sub
 End Class
