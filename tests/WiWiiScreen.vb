@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>Opens frm_WiWii as the program does and raises control events as the user's mouse would.</summary>
