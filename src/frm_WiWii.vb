@@ -84,7 +84,7 @@ Public Class frm_WiWii
 
         ' cols counts tile rows (from height) and rows counts tiles per row (from width); the tile
         ' picture is scaled as if the screen were 800 by 600.
-        Dim cols = System.Math.Round((WiWii_entryplace.Height / (My.Resources.WiWiientry.Height * (Me.Height / 600) - 0.5)), 0)
+        Dim cols = System.Math.Round((WiWii_entryplace.Height / (My.Resources.WiWiientry.Height * (Me.Height / 600)) - 0.5), 0)
         ' Subtracting 0.5 before rounding rounds down: 740 / 120 = 6.17, minus 0.5 gives 5.67,
         ' which rounds to 6.
         Dim rows = System.Math.Round((WiWii_entryplace.Width / (My.Resources.WiWiientry.Width * (Me.Width / 800)) - 0.5), 0)

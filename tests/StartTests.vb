@@ -15,6 +15,15 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub TileRowsStayInTheTopSeventyPercentOfALowWindow()
+        Using low As New frm_WiWii With {.ClientSize = New Size(763, 90)}
+            low.Show()
+            Dim tiles = low.Controls.OfType(Of PictureBox).Where(Function(box) box IsNot low.pic_Close)
+            Assert.All(tiles, Sub(t) Assert.InRange(t.Bottom, 0, 90 * 0.7))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TopRightCornerShowsCloseButtonAndLeavingHidesIt()
         Raise(Form, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, Form.Width - 30, 5, 0))
         Assert.False(Form.pic_Close.Visible)
