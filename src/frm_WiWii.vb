@@ -205,11 +205,10 @@ Public Class frm_WiWii
     End Sub
 
     ''' <summary>
-    ''' The End statement stops the program at once without raising FormClosing, so leaving through
-    ''' this button skips saving tiles and pictures.
+    ''' Closes the window like any other close, so FormClosing saves tiles and pictures.
     ''' </summary>
     Private Sub pic_Close_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pic_Close.MouseClick
-        End
+        Me.Close()
     End Sub
 
     Private Sub pic_Close_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles pic_Close.MouseLeave

@@ -24,7 +24,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub TopRightCornerShowsCloseButtonAndLeavingHidesIt()
+    Public Sub TopRightCornerShowsCloseButtonThatClosesAndSavesAndLeavingHidesIt()
         Raise(Form, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, Form.Width - 30, 5, 0))
         Assert.False(Form.pic_Close.Visible)
         Raise(Form, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, Form.Width - 5, 5, 0))
@@ -33,5 +33,9 @@ Public Class StartTests
         Raise(Form.pic_Close, "OnMouseLeave", EventArgs.Empty)
         Assert.False(Form.pic_Close.Visible)
         Assert.False(Form.lbl_close.Visible)
+        Raise(Form, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, Form.Width - 5, 5, 0))
+        Click(Form.pic_Close, MouseButtons.Left)
+        Assert.True(Form.IsDisposed)
+        Assert.True(IO.File.Exists(IO.Path.Combine(ProgramFolder, "chanells.Wii")))
     End Sub
 End Class
