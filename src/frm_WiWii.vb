@@ -78,8 +78,8 @@ Public Class frm_WiWii
 
     End Sub
     Sub New_WiWii_entrys()
-        ' A missing picture file makes Image.FromFile throw; resuming leaves that slot Nothing and
-        ' the tile without an image.
+        ' A missing picture file makes ReadAllBytes throw; resuming leaves that slot Nothing and
+        ' the tile without an image. Reading the bytes leaves the file free for FormClosing to save.
         On Error Resume Next
 
         ' cols counts tile rows (from height) and rows counts tiles per row (from width); the tile
@@ -105,7 +105,7 @@ Public Class frm_WiWii
         Dim modu = Drawing.Icon.ExtractAssociatedIcon((My.Application.GetEnvironmentVariable("windir") & "\explorer.exe")).ToBitmap
         WiWii_image = Array.CreateInstance((modu.GetType), CInt(cols * rows))
         For i As Integer = 0 To WiWii_image.Length - 1
-            WiWii_image(i) = Drawing.Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "chanells.Wii." & i.ToString))
+            WiWii_image(i) = Drawing.Image.FromStream(New IO.MemoryStream(My.Computer.FileSystem.ReadAllBytes(IO.Path.Combine(My.Application.Info.DirectoryPath, "chanells.Wii." & i.ToString))))
         Next
         For rowsi As Integer = 1 To cols
             For colsi As Integer = 1 To rows
