@@ -15,7 +15,7 @@ Public Class frm_WiWii
     ''' slots without a picture.
     ''' </summary>
     Private Sub frm_WiWii_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        FileOpen(1, My.Application.Info.DirectoryPath & "\chanells.Wii", OpenMode.Random, OpenAccess.Default, OpenShare.Default, -1)
+        FileOpen(1, My.Application.Info.DirectoryPath & "\chanells.Wii", OpenMode.Random, OpenAccess.Default, OpenShare.Default, 32767)
         FilePutObject(1, WiWii_inhalt, 1)
         FileClose(1)
         For i As Integer = 0 To WiWii_image.Length - 1
@@ -28,7 +28,7 @@ Public Class frm_WiWii
         Me.Cursor = Cursors.WaitCursor
         ' Without this file WiWii_inhalt stays Nothing and New_WiWii_entrys fills it with blanks.
         If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\chanells.Wii") Then
-            FileOpen(1, My.Application.Info.DirectoryPath & "\chanells.Wii", OpenMode.Random, OpenAccess.Default, OpenShare.Default, -1)
+            FileOpen(1, My.Application.Info.DirectoryPath & "\chanells.Wii", OpenMode.Random, OpenAccess.Default, OpenShare.Default, 32767)
             FileGetObject(1, WiWii_inhalt, 1)
             FileClose(1)
         End If

@@ -3,7 +3,7 @@ Public Class RestartTests
 
     <Fact>
     Public Sub ClosingSavesTilesAndTheNextStartRestoresThem()
-        Dim program = IO.Path.Combine(Folder, "s")
+        Dim program = IO.Path.Combine(Folder, "program with an ordinary name")
         IO.File.WriteAllText(program, "")
         SetUp(Tiles()(0), Sub(d) Choose(d, program), True)
         SetUp(Tiles()(5), Sub(d)

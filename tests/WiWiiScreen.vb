@@ -5,7 +5,6 @@ Public MustInherit Class WiWiiScreen
     Implements IDisposable
 
     Protected ReadOnly Form As frm_WiWii
-    ' chanells.Wii keeps all tile settings in one record of the default 128 bytes: short paths.
     Protected ReadOnly Folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N").Remove(6))).FullName
 
     Protected Sub New()
