@@ -93,12 +93,15 @@ Public Class frm_WiWii
         Dim newabstandx As Object = ((WiWii_entryplace.Width - (rows * (My.Resources.WiWiientry.Width * (Me.Width / 800)))) / (rows + 1))
         Dim newabstandy As Object = ((WiWii_entryplace.Height - (cols * (My.Resources.WiWiientry.Height * (Me.Height / 600)))) / (cols + 1))
 
-        ' Only without a saved file: one empty string per tile.
-        If WiWii_inhalt Is Nothing = True Then
+        ' Without a saved file, or with fewer saved settings than tiles: one empty string per tile,
+        ' then the saved settings over them.
+        If WiWii_inhalt Is Nothing = True OrElse WiWii_inhalt.Length < cols * rows Then
+            Dim saved As System.Array = WiWii_inhalt
             WiWii_inhalt = Array.CreateInstance((Me.Text.GetType), CInt(cols * rows))
             For i As Integer = 0 To WiWii_inhalt.Length - 1
                 WiWii_inhalt(i) = ""
             Next
+            If saved IsNot Nothing Then Array.Copy(saved, WiWii_inhalt, saved.Length)
         End If
 
         ' modu is used only for its type, so WiWii_image holds Bitmaps.
