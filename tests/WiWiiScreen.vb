@@ -5,7 +5,7 @@ Public MustInherit Class WiWiiScreen
     Implements IDisposable
 
     Protected ReadOnly Form As frm_WiWii
-    Protected ReadOnly Folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N").Remove(6))).FullName
+    Protected ReadOnly Folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
 
     Protected Sub New()
         DeleteSavedTiles()
