@@ -82,16 +82,15 @@ Public Class frm_WiWii
         ' the tile without an image. Reading the bytes leaves the file free for FormClosing to save.
         On Error Resume Next
 
-        ' cols counts tile rows (from height) and rows counts tiles per row (from width); the tile
-        ' picture is scaled as if the screen were 800 by 600.
-        Dim cols = System.Math.Round((WiWii_entryplace.Height / (My.Resources.WiWiientry.Height * (Me.Height / 600)) - 0.5), 0)
+        ' The tile picture is scaled as if the screen were 800 by 600.
+        Dim rows = System.Math.Round((WiWii_entryplace.Height / (My.Resources.WiWiientry.Height * (Me.Height / 600)) - 0.5), 0)
         ' Subtracting 0.5 before rounding rounds down: 740 / 120 = 6.17, minus 0.5 gives 5.67,
         ' which rounds to 6.
-        Dim rows = System.Math.Round((WiWii_entryplace.Width / (My.Resources.WiWiientry.Width * (Me.Width / 800)) - 0.5), 0)
-        ' Spreads the spare width over rows + 1 equal gaps: (740 - 6 * 120) / 7 is about 2.9
+        Dim cols = System.Math.Round((WiWii_entryplace.Width / (My.Resources.WiWiientry.Width * (Me.Width / 800)) - 0.5), 0)
+        ' Spreads the spare width over cols + 1 equal gaps: (740 - 6 * 120) / 7 is about 2.9
         ' pixels.
-        Dim newabstandx As Object = ((WiWii_entryplace.Width - (rows * (My.Resources.WiWiientry.Width * (Me.Width / 800)))) / (rows + 1))
-        Dim newabstandy As Object = ((WiWii_entryplace.Height - (cols * (My.Resources.WiWiientry.Height * (Me.Height / 600)))) / (cols + 1))
+        Dim newabstandx As Object = ((WiWii_entryplace.Width - (cols * (My.Resources.WiWiientry.Width * (Me.Width / 800)))) / (cols + 1))
+        Dim newabstandy As Object = ((WiWii_entryplace.Height - (rows * (My.Resources.WiWiientry.Height * (Me.Height / 600)))) / (rows + 1))
 
         ' Without a saved file, or with fewer saved settings than tiles: one empty string per tile,
         ' then the saved settings over them.
@@ -110,8 +109,8 @@ Public Class frm_WiWii
         For i As Integer = 0 To WiWii_image.Length - 1
             WiWii_image(i) = Drawing.Image.FromStream(New IO.MemoryStream(My.Computer.FileSystem.ReadAllBytes(IO.Path.Combine(My.Application.Info.DirectoryPath, "chanells.Wii." & i.ToString))))
         Next
-        For rowsi As Integer = 1 To cols
-            For colsi As Integer = 1 To rows
+        For rowsi As Integer = 1 To rows
+            For colsi As Integer = 1 To cols
                 Dim insert1 As New PictureBox
                 insert1.BackgroundImageLayout = ImageLayout.Stretch
                 insert1.BackgroundImage = My.Resources.WiWiientry
