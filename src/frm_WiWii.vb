@@ -126,7 +126,7 @@ Public Class frm_WiWii
                 ' The name is the tile's index into WiWii_inhalt and WiWii_image and its picture
                 ' file suffix.
                 insert1.Name = WiWiis.ToString
-                AddHandler insert1.MouseClick, AddressOf WiWii_Rechtsclick
+                AddHandler insert1.MouseClick, AddressOf WiWii_click
                 AddHandler insert1.MouseHover, AddressOf WiWii_hover
                 AddHandler insert1.MouseLeave, AddressOf WiWii_leave
 
@@ -147,7 +147,7 @@ Public Class frm_WiWii
     Sub WiWii_leave(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.Default
     End Sub
-    Sub WiWii_Rechtsclick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Sub WiWii_click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If e.Button = MouseButtons.Right Then
 
             If sender.tag Is Nothing Then
