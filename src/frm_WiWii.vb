@@ -103,9 +103,7 @@ Public Class frm_WiWii
             If saved IsNot Nothing Then Array.Copy(saved, WiWii_inhalt, saved.Length)
         End If
 
-        ' modu is used only for its type, so WiWii_image holds Bitmaps.
-        Dim modu = Drawing.Icon.ExtractAssociatedIcon((My.Application.GetEnvironmentVariable("windir") & "\explorer.exe")).ToBitmap
-        WiWii_image = Array.CreateInstance((modu.GetType), CInt(cols * rows))
+        WiWii_image = Array.CreateInstance(GetType(Bitmap), CInt(cols * rows))
         For i As Integer = 0 To WiWii_image.Length - 1
             WiWii_image(i) = Drawing.Image.FromStream(New IO.MemoryStream(My.Computer.FileSystem.ReadAllBytes(IO.Path.Combine(My.Application.Info.DirectoryPath, "chanells.Wii." & i.ToString))))
         Next
