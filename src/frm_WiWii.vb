@@ -96,7 +96,7 @@ Public Class frm_WiWii
         ' then the saved settings over them.
         If WiWii_inhalt Is Nothing = True OrElse WiWii_inhalt.Length < cols * rows Then
             Dim saved As System.Array = WiWii_inhalt
-            WiWii_inhalt = Array.CreateInstance((Me.Text.GetType), CInt(cols * rows))
+            WiWii_inhalt = Array.CreateInstance(GetType(String), CInt(cols * rows))
             For i As Integer = 0 To WiWii_inhalt.Length - 1
                 WiWii_inhalt(i) = ""
             Next
