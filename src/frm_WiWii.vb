@@ -36,7 +36,7 @@ Public Class frm_WiWii
         ' Tiles take the top 70% of the height with a 5% margin; time and date go below.
         WiWii_obererBereich_size = Me.Height * 0.7
         WiWii_Platzhalter_size = Me.Height * 0.05
-        WiWii_entryplace.Location = New System.Drawing.Size(WiWii_Platzhalter_size, WiWii_Platzhalter_size)
+        WiWii_entryplace.Location = New System.Drawing.Point(WiWii_Platzhalter_size, WiWii_Platzhalter_size)
         WiWii_entryplace.Size = New System.Drawing.Size(Me.Width - 2 * WiWii_Platzhalter_size, WiWii_obererBereich_size - WiWii_Platzhalter_size)
 
 
